@@ -1,0 +1,5 @@
+Namespace InstallerStudysLyceeV6Weebly
+Public Class DialogAide1
+
+End Class
+End Namespace

@@ -1,0 +1,5 @@
+Namespace InstallerStudysLyceeV6Weebly
+Public Class DialogMessage2
+
+End Class
+End Namespace
