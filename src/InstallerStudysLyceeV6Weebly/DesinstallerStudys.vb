@@ -11,9 +11,11 @@ Public Class DesinstallerStudys
         Dim FolderPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory)
 
         For Each repertoireCible In {"C:\StudysPlusLycee", chemin + "\StudysPlusLycee"}
-            If My.Computer.FileSystem.DirectoryExists(repertoireCible) = True Then
+            Try
                 My.Computer.FileSystem.DeleteDirectory(repertoireCible, FileIO.DeleteDirectoryOption.DeleteAllContents)
-            End If
+            Catch ex As IO.DirectoryNotFoundException
+                'Rien à supprimer
+            End Try
         Next
         Dim fichiers As New List(Of String) From {repertoireStartup + "\studys_template.dotm", repertoireStartup + "\classeur.dotm"}
         'Raccourcis du lancement à la demande : nom du modèle sans .dotm
@@ -22,9 +24,11 @@ Public Class DesinstallerStudys
             fichiers.Add(FolderPath + "\" + nomRaccourci + ".lnk")
         Next
         For Each fichier In fichiers
-            If My.Computer.FileSystem.FileExists(fichier) = True Then
+            Try
                 My.Computer.FileSystem.DeleteFile(fichier)
-            End If
+            Catch ex As IO.FileNotFoundException
+                'Rien à supprimer
+            End Try
         Next
         MessageBox.Show("Studys est désinstallé", "Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
         Me.Close()
