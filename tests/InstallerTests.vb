@@ -1,7 +1,3 @@
-Imports System.IO.Compression
-Imports System.Net
-Imports System.Reflection
-
 Namespace InstallerStudysLyceeV6Weebly
 ' Run under Xvfb with MONO_IOMAP=all: the installer's Windows paths land below the working folder, new for each test.
 Public Class InstallerTests
