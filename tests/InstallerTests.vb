@@ -1,8 +1,7 @@
 Namespace InstallerStudysLyceeV6Weebly
 ' Run under Xvfb with MONO_IOMAP=all: the installer's Windows paths land below the working folder, new for each test.
 Public Class InstallerTests
-    Shared ReadOnly Startup As String = "C:/Users/" & Environment.UserName & "/AppData/Roaming/Microsoft/Word/STARTUP"
-    Shared ReadOnly Modeles As String = "C:/Users/" & Environment.UserName & "/AppData/Roaming/Microsoft/Templates"
+    ReadOnly Startup, Modeles As String
     Shared ReadOnly Bureau As String = Environment.GetFolderPath(Environment.SpecialFolder.DesktopDirectory)
     ' The site stand-in serves these archives; the installer's WebClient reaches it as its proxy.
     Shared ReadOnly Archives As String = Dossier()
@@ -22,8 +21,12 @@ Public Class InstallerTests
         Directory.CreateDirectory(Bureau)
     End Sub
 
+    ' Word's folders lie in the application data folder, which Mono takes from XDG_CONFIG_HOME: new for each test too.
     Sub New()
         Environment.CurrentDirectory = Dossier()
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Dossier())
+        Startup = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/Microsoft/Word/STARTUP"
+        Modeles = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "/Microsoft/Templates"
     End Sub
 
     Shared Function Dossier() As String

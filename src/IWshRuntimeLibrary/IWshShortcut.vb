@@ -8,7 +8,11 @@ Public Interface IWshShortcut
 	
 	<DispId(0)> ReadOnly Property FullName() As <MarshalAs(UnmanagedType.BStr)> String
 	
+	Sub _VtblGap1_9()
+	
 	<DispId(1005)> Property TargetPath() As <MarshalAs(UnmanagedType.BStr)> String
+	
+	Sub _VtblGap2_5()
 	
 	''' <summary>
 	''' Changes persist only after Save.

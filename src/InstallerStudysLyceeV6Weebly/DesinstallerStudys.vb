@@ -5,9 +5,9 @@ Public Class DesinstallerStudys
     ' Suppression de ce que l'installateur a mis en place, aux mêmes chemins
     '============================================================================================================
     Private Sub Desinstaller_Click(sender As Object, e As EventArgs) Handles Desinstaller.Click
-        Dim userName = System.Environment.UserName
-        Dim chemin As String = "C:\Users\" & userName & "\AppData\Roaming\Microsoft\Templates"
-        Dim repertoireStartup As String = "C:\Users\" & userName & "\AppData\Roaming\Microsoft\Word\STARTUP"
+        Dim repertoireRoaming = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData)
+        Dim chemin As String = repertoireRoaming & "\Microsoft\Templates"
+        Dim repertoireStartup As String = repertoireRoaming & "\Microsoft\Word\STARTUP"
         Dim FolderPath As String = System.Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory)
 
         For Each repertoireCible In {"C:\StudysPlusLycee", chemin + "\StudysPlusLycee"}

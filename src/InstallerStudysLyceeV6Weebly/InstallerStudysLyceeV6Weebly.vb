@@ -40,9 +40,9 @@ Public Class InstallerStudysLyceeV6Weebly
         'Maccès : C:\Users\utilisateur\Library\Group Containers\UBF8T346G9.Office\User Content\Templates
         'Win7 ?? C:\Users\utilisateur\AppData\Roaming\Microsoft\Templates
         Dim repertoireAppdata = "STARTUP"
-        Dim userName = System.Environment.UserName
-        Dim chemin As String = "C:\Users\" & userName & "\AppData\Roaming\Microsoft\Templates"
-        repertoireStartup = "C:\Users\" & userName & "\AppData\Roaming\Microsoft\Word\" & repertoireAppdata
+        Dim repertoireRoaming = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData)
+        Dim chemin As String = repertoireRoaming & "\Microsoft\Templates"
+        repertoireStartup = repertoireRoaming & "\Microsoft\Word\" & repertoireAppdata
 
         'répertoire de téléchargement de l'archive et de son extraction
         nomFichierModele = ""
@@ -117,6 +117,7 @@ Public Class InstallerStudysLyceeV6Weebly
                 fichierZippe = adresseInternet + classeurOuStudys + ".zip"
                 cheminModeleZippe = repertoireTemp + "\" + classeurOuStudys + ".zip"
                 If download(fichierZippe, cheminModeleZippe) = False Then
+                    supprimerRepertoire(repertoireTemp)
                     Exit Sub
                 End If
                 DialogMessage2.ShowDialog()

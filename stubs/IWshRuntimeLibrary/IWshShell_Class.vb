@@ -25,6 +25,13 @@ Public Class IWshShell_Class
 
         Public Property TargetPath As String Implements IWshShortcut.TargetPath
 
+        ' The interface's vtable gaps: slots of the COM members that nothing here calls.
+        Public Sub _VtblGap1_9() Implements IWshShortcut._VtblGap1_9
+        End Sub
+
+        Public Sub _VtblGap2_5() Implements IWshShortcut._VtblGap2_5
+        End Sub
+
         Public Sub Save() Implements IWshShortcut.Save
             System.IO.File.WriteAllText(nom, TargetPath)
         End Sub
