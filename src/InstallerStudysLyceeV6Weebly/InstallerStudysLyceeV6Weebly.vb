@@ -39,10 +39,9 @@ Public Class InstallerStudysLyceeV6Weebly
         'Gestion du classeur
         'Maccès : C:\Users\utilisateur\Library\Group Containers\UBF8T346G9.Office\User Content\Templates
         'Win7 ?? C:\Users\utilisateur\AppData\Roaming\Microsoft\Templates
-        Dim repertoireAppdata = "STARTUP"
         Dim repertoireRoaming = System.Environment.GetFolderPath(System.Environment.SpecialFolder.ApplicationData)
         Dim chemin As String = repertoireRoaming & "\Microsoft\Templates"
-        repertoireStartup = repertoireRoaming & "\Microsoft\Word\" & repertoireAppdata
+        repertoireStartup = repertoireRoaming & "\Microsoft\Word\STARTUP"
 
         'répertoire de téléchargement de l'archive et de son extraction
         nomFichierModele = ""
