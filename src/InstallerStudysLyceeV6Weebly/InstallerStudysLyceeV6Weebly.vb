@@ -345,7 +345,7 @@ Public Class InstallerStudysLyceeV6Weebly
         AboutBoxStudys.ShowDialog()
     End Sub
 
-    Private Sub Aide3_Click_1(sender As Object, e As EventArgs) Handles Aide3.Click
+    Private Sub Aide3_Click(sender As Object, e As EventArgs) Handles Aide3.Click
         DialogAide3.ShowDialog()
     End Sub
 End Class
